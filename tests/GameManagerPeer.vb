@@ -1,0 +1,67 @@
+' The test's side of the game manager: the program's default frmMain runs on its own UI thread,
+' and this fixture talks to it over UDP on 127.0.0.1 as the game manager would.
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of GameManagerPeer)
+End Class
+
+Public Class GameManagerPeer
+    Public Form As frmMain
+    Public ReadOnly StartMessages As New List(Of String)
+    Private ReadOnly Peer As New UdpClient(New IPEndPoint(IPAddress.Loopback, 65529))
+
+    Public Sub New()
+        Peer.Client.ReceiveTimeout = 2000
+        Dim started As New ManualResetEvent(False)
+        Dim ui As New Thread(Sub()
+                                 Form = Global.RemoteProfilingApp.My.MyProject.Forms.frmMain
+                                 AddHandler Form.Shown, Sub() started.Set()
+                                 Application.Run(Form)
+                             End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        started.WaitOne(20000)
+        StartMessages.Add(Receive())
+        StartMessages.Add(Receive())
+    End Sub
+
+    Public Function UI(Of T)(f As Func(Of T)) As T
+        Return CType(Form.Invoke(f), T)
+    End Function
+
+    Public Sub UI(a As Action)
+        Form.Invoke(a)
+    End Sub
+
+    Public Sub Send(message As String)
+        Dim bytes = Text.Encoding.ASCII.GetBytes(message)
+        Peer.Send(bytes, bytes.Length, New IPEndPoint(IPAddress.Loopback, 65528))
+    End Sub
+
+    ' The next message the program sent, or Nothing after the timeout.
+    Public Function Receive(Optional from As UdpClient = Nothing) As String
+        Dim sender As New IPEndPoint(IPAddress.Any, 0)
+        Try
+            Return Text.Encoding.ASCII.GetString(If(from, Peer).Receive(sender))
+        Catch ex As SocketException
+            Return Nothing
+        End Try
+    End Function
+
+    Public Sub Drain()
+        Peer.Client.ReceiveTimeout = 300
+        While Receive() IsNot Nothing
+        End While
+        Peer.Client.ReceiveTimeout = 2000
+    End Sub
+
+    ' Waits until the UI thread sees the condition hold, up to two seconds.
+    Public Function WaitFor(condition As Func(Of Boolean)) As Boolean
+        For i = 1 To 40
+            If UI(condition) Then Return True
+            Thread.Sleep(50)
+        Next
+        Return False
+    End Function
+End Class
