@@ -14,6 +14,7 @@ Public Class frmIPSettings
     Private Sub btn_SaveIP_Click(sender As System.Object, e As System.EventArgs) Handles btn_SaveIP.Click
         Dim IP_Text As String = txt_IP_1.Text & "." & txt_IP_2.Text & "." & txt_IP_3.Text & "." & txt_IP_4.Text
         Dim IPcheck As Boolean = IsAddressValid(IP_Text)
+        System.IO.Directory.CreateDirectory(Saved_IP_Address_File.Substring(0, Saved_IP_Address_File.LastIndexOf("\")))
         If txt_IP_1.Text = "127" And txt_IP_2.Text = "0" And txt_IP_3.Text = "0" And txt_IP_4.Text = "1" Then
             System.IO.File.Delete(Saved_IP_Address_File)
             frmMain.SetGameManagersIP = "127.0.0.1"
