@@ -6,11 +6,14 @@ Public Class ProgramCollection
 End Class
 
 Public Class GameManagerPeer
+    Implements IDisposable
     Public Form As frmMain
     Public ReadOnly StartMessages As New List(Of String)
     Private ReadOnly Peer As New UdpClient(New IPEndPoint(IPAddress.Loopback, 65529))
 
     Public Sub New()
+        ' A fresh local application data folder, so that no saved address or banner of a user counts.
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
         Peer.Client.ReceiveTimeout = 2000
         Dim started As New ManualResetEvent(False)
         Dim ui As New Thread(Sub()
@@ -24,6 +27,11 @@ Public Class GameManagerPeer
         started.WaitOne(20000)
         StartMessages.Add(Receive())
         StartMessages.Add(Receive())
+    End Sub
+
+    ' Closes the window on its own thread, so that no finalizer has to dispose it later.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI(AddressOf Form.Close)
     End Sub
 
     Public Function UI(Of T)(f As Func(Of T)) As T
@@ -48,6 +56,11 @@ Public Class GameManagerPeer
             Return Nothing
         End Try
     End Function
+
+    ' Raises a protected event method of a control, as Windows does on a key press or mouse event.
+    Public Shared Sub Raise(control As Control, method As String, args As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
+    End Sub
 
     Public Sub Drain()
         Peer.Client.ReceiveTimeout = 300
