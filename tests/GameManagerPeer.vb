@@ -62,6 +62,11 @@ Public Class GameManagerPeer
         GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
     End Sub
 
+    ' A path that the program keeps in a private field, as it wrote it.
+    Public Shared Function PathIn(owner As Object, field As String) As String
+        Return owner.GetType().GetField(field, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(owner).ToString()
+    End Function
+
     Public Sub Drain()
         Peer.Client.ReceiveTimeout = 300
         While Receive() IsNot Nothing

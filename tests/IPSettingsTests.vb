@@ -2,11 +2,16 @@
 Public Class IPSettingsTests
     Implements IDisposable
     Private ReadOnly GM As GameManagerPeer
-    Private ReadOnly SavedFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "/PrileMex_RemoteProfiler"
+    Private ReadOnly SavedFile As String
+    Private ReadOnly SavedFolder As String
 
     Public Sub New(peer As GameManagerPeer)
         GM = peer
         GM.Drain()
+        Using dialog As New frmIPSettings()
+            SavedFile = GameManagerPeer.PathIn(dialog, "Saved_IP_Address_File")
+        End Using
+        SavedFolder = SavedFile.Substring(0, SavedFile.LastIndexOf("\"))
     End Sub
 
     ' Leaves the program as it started, whatever a test did: no dialog, no saved address, 127.0.0.1.
@@ -52,19 +57,19 @@ Public Class IPSettingsTests
             Dim dialog = OpenDialog()
             SaveAddress(dialog, "2")
             Assert.Equal({"GetOnOffStatus", "GetCurrentProfile"}, {GM.Receive(other), GM.Receive(other)})
-            Assert.Equal("127.0.0.2", IO.File.ReadAllText(SavedFolder + "/GameManager_SavedIp.cfg").Trim())
+            Assert.Equal("127.0.0.2", IO.File.ReadAllText(SavedFile).Trim())
             Assert.True(GM.UI(Function() dialog.IsDisposed AndAlso GM.Form.Enabled))
         End Using
         IO.Directory.Delete(SavedFolder, True)
         SaveAddress(OpenDialog(), "1")
         Assert.Equal({"GetOnOffStatus", "GetCurrentProfile"}, {GM.Receive(), GM.Receive()})
-        Assert.False(IO.File.Exists(SavedFolder + "/GameManager_SavedIp.cfg"))
+        Assert.False(IO.File.Exists(SavedFile))
     End Sub
 
     <Fact>
     Public Sub SavedAddress_IsUsedAtStart_AndShownInTheDialog()
         IO.Directory.CreateDirectory(SavedFolder)
-        IO.File.WriteAllText(SavedFolder + "/GameManager_SavedIp.cfg", "127.0.0.3" + Environment.NewLine)
+        IO.File.WriteAllText(SavedFile, "127.0.0.3" + Environment.NewLine)
         Using other = Listen("127.0.0.3")
             ' Form1_Load reads the saved address this way before it connects.
             GM.UI(Sub() Global.RemoteProfilingApp.My.MyProject.Forms.frmIPSettings.LoadManagersIP())

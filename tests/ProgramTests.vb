@@ -69,8 +69,7 @@ Public Class ProgramTests
         GM.Send("banner")
         Assert.True(GM.WaitFor(Function() Form.pic_Banner.Image IsNot Nothing))
         Assert.Equal(Color.FromArgb(200, 100, 50), GM.UI(Function() CType(Form.pic_Banner.Image, Bitmap).GetPixel(5, 5)))
-        Dim cached = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "/SimTools_RemoteProfiler/Banners/banner game.jpg"
-        Assert.True(IO.File.Exists(cached))
+        Assert.True(IO.File.Exists(GameManagerPeer.PathIn(Form, "SavePath") + "\Banners\banner game.jpg"))
 
         SendProfile("other game", "100,0,0,0,0,0,0,0,0,0")
         GM.UI(Sub() Form.pic_Banner.Image = Nothing)
