@@ -63,15 +63,14 @@ Module GameManager
 
     Sub Handle(words As String())
         Dim profile As Profile = Profiles(Current)
-        Select Case words(0).ToLower()
-            Case "getonoffstatus"
-                Answer("onoffstatus," + If(IsOn, "on", "off") + ",true")
-            Case "setonoffstatus"
-                IsOn = words(1).ToLower() = "on"
+        Dim command As String = words(0).ToLower()
+        Select Case command
+            Case "getonoffstatus", "setonoffstatus"
+                If command = "setonoffstatus" Then IsOn = words(1).ToLower() = "on"
                 Answer("onoffstatus," + If(IsOn, "on", "off") + ",true")
             Case "getcurrentprofile", "getnextprofile", "getlastprofile"
-                If words(0).ToLower() = "getnextprofile" Then Current = (Current + 1) Mod Profiles.Count
-                If words(0).ToLower() = "getlastprofile" Then Current = (Current - 1 + Profiles.Count) Mod Profiles.Count
+                If command = "getnextprofile" Then Current = (Current + 1) Mod Profiles.Count
+                If command = "getlastprofile" Then Current = (Current - 1 + Profiles.Count) Mod Profiles.Count
                 profile = Profiles(Current)
                 Answer("profile," + profile.Game.Name + "," + profile.Name + "," + String.Join(",", profile.Values))
             Case "setprofile"

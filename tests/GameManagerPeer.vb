@@ -9,12 +9,11 @@ Public Class GameManagerPeer
     Implements IDisposable
     Public Form As frmMain
     Public ReadOnly StartMessages As New List(Of String)
-    Private ReadOnly Peer As New UdpClient(New IPEndPoint(IPAddress.Loopback, 65529))
+    Private ReadOnly Peer As UdpClient = Listen("127.0.0.1")
 
     Public Sub New()
         ' A fresh local application data folder, so that no saved address or banner of a user counts.
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()))
-        Peer.Client.ReceiveTimeout = 2000
         Dim started As New ManualResetEvent(False)
         Dim ui As New Thread(Sub()
                                  Form = Global.RemoteProfilingApp.My.MyProject.Forms.frmMain
@@ -33,6 +32,13 @@ Public Class GameManagerPeer
     Public Sub Dispose() Implements IDisposable.Dispose
         UI(AddressOf Form.Close)
     End Sub
+
+    ' A game manager's socket on the given address, whose Receive gives up after two seconds.
+    Public Shared Function Listen(address As String) As UdpClient
+        Dim client As New UdpClient(New IPEndPoint(IPAddress.Parse(address), 65529))
+        client.Client.ReceiveTimeout = 2000
+        Return client
+    End Function
 
     Public Function UI(Of T)(f As Func(Of T)) As T
         Return CType(Form.Invoke(f), T)

@@ -45,15 +45,9 @@ Public Class IPSettingsTests
         Return args.Handled
     End Function
 
-    Private Shared Function Listen(address As String) As UdpClient
-        Dim client As New UdpClient(New IPEndPoint(IPAddress.Parse(address), 65529))
-        client.Client.ReceiveTimeout = 2000
-        Return client
-    End Function
-
     <Fact>
     Public Sub Save_WritesTheAddressAndReconnects_AndSavingTheDefaultDeletesIt()
-        Using other = Listen("127.0.0.2")
+        Using other = GameManagerPeer.Listen("127.0.0.2")
             Dim dialog = OpenDialog()
             SaveAddress(dialog, "2")
             Assert.Equal({"GetOnOffStatus", "GetCurrentProfile"}, {GM.Receive(other), GM.Receive(other)})
@@ -70,7 +64,7 @@ Public Class IPSettingsTests
     Public Sub SavedAddress_IsUsedAtStart_AndShownInTheDialog()
         IO.Directory.CreateDirectory(SavedFolder)
         IO.File.WriteAllText(SavedFile, "127.0.0.3" + Environment.NewLine)
-        Using other = Listen("127.0.0.3")
+        Using other = GameManagerPeer.Listen("127.0.0.3")
             ' Form1_Load reads the saved address this way before it connects.
             GM.UI(Sub() Global.RemoteProfilingApp.My.MyProject.Forms.frmIPSettings.LoadManagersIP())
             GM.UI(Sub() GM.Form.btn_Next_Profile.PerformClick())
