@@ -30,6 +30,7 @@ Public Class frmMain
     Public WriteOnly Property SetGameManagersIP() As String
         Set(ByVal Value As String)
             Me.GameManagersIpAddress = Value
+            If GameManagerUDPSender IsNot Nothing Then GameManagerUDPSender.Close()
             GameManagerUDPSender = New UdpClient
             GameManagerUDPSender.Connect(Me.GameManagersIpAddress, Me.GameManagerUDPSender_Port)
         End Set
@@ -47,7 +48,8 @@ Public Class frmMain
         For Each p As Process In processes
             If p.ProcessName = "SimTools - Remote Profiler" Then
                 process_count += 1
-            ElseIf process_count = 2 Then
+            End If
+            If process_count = 2 Then
                 MsgBox("SimTools Remote Profiler is already Running!" + ControlChars.NewLine, MsgBoxStyle.Exclamation, "Already Running")
                 End
             End If
@@ -68,6 +70,7 @@ Public Class frmMain
         Me.GameManagerUDPListener_ThreadReceive.Start()
 
         ' Setup UDP Sender
+        If GameManagerUDPSender IsNot Nothing Then GameManagerUDPSender.Close()
         Me.GameManagerUDPSender = New UdpClient
         Me.GameManagerUDPSender.Connect(Me.GameManagersIpAddress, Me.GameManagerUDPSender_Port)
 
@@ -145,6 +148,7 @@ Public Class frmMain
                     Threading.Thread.Sleep(25)
                     Dim BannerFile As String = BannerPath(lbl_GameName.Text)
                     If BannerFile IsNot Nothing AndAlso File.Exists(BannerFile) Then
+                        If pic_Banner.Image IsNot Nothing Then pic_Banner.Image.Dispose()
                         pic_Banner.Image = System.Drawing.Bitmap.FromFile(BannerFile)
                     Else
                         GameManager_UDPClient_SendData("GetBanner")
@@ -224,6 +228,7 @@ Public Class frmMain
                 ResetForm()
             End If
         Catch ex As Exception
+            Me.Respond = True
             MessageBox.Show("Garbled Command")
         End Try
     End Sub
@@ -299,9 +304,11 @@ Public Class frmMain
             Dim obj As System.IO.StreamReader
             obj = New System.IO.StreamReader(BannerClient.GetStream)
 
-            While obj.Peek > -1
+            While Not obj.EndOfStream
                 Data = Data & Convert.ToChar(obj.Read()).ToString
             End While
+            obj.Close()
+            BannerClient.Close()
 
             Try
                 Dim samp As Image
@@ -414,21 +421,21 @@ Public Class frmMain
         txt_Surge.Text = CStr(sb_Surge.Value)
     End Sub
     Private Sub sb_Extra1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sb_Extra1.ValueChanged
-        If btn__Extra1.BackColor <> Color.Red Then
+        If btn__Extra1.BackColor <> Color.Red AndAlso Me.Respond Then
             sb_Extra1.Value = 0
         Else
             txt_Extra1.Text = CStr(sb_Extra1.Value)
         End If
     End Sub
     Private Sub sb_Extra2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sb_Extra2.ValueChanged
-        If btn__Extra2.BackColor <> Color.Red Then
+        If btn__Extra2.BackColor <> Color.Red AndAlso Me.Respond Then
             sb_Extra2.Value = 0
         Else
             txt_Extra2.Text = CStr(sb_Extra2.Value)
         End If
     End Sub
     Private Sub sb_Extra3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sb_Extra3.ValueChanged
-        If btn__Extra3.BackColor <> Color.Red Then
+        If btn__Extra3.BackColor <> Color.Red AndAlso Me.Respond Then
             sb_Extra3.Value = 0
         Else
             txt_Extra3.Text = CStr(sb_Extra3.Value)

@@ -43,10 +43,12 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub Profile_FillsNameAndValues_AndANewGameAsksForItsDetails()
-        SendDOFsUsed("true,true,true,true,true,true,true,true,true")
+        ' The extras are still unmarked from the last game: the new profile's values stand all the same.
+        SendDOFsUsed("true,true,true,true,true,true,false,false,false")
         GM.Send("profile,Game Two,Sport,90,1,-2,3,-4,5,-6,7,-8,9")
         Assert.True(GM.WaitFor(Function() Form.lbl_ProfileName.Text = "sport"))
         Assert.Equal({90, 1, -2, 3, -4, 5, -6, 7, -8, 9}, Values())
+        Assert.Equal("7,-8,9", GM.UI(Function() Form.txt_Extra1.Text + "," + Form.txt_Extra2.Text + "," + Form.txt_Extra3.Text))
         Assert.Equal("game two", GM.UI(Function() Form.lbl_GameName.Text))
         Assert.Equal({"GetDOFsUsed", "GetExtraNames", "GetBanner"}, {GM.Receive(), GM.Receive(), GM.Receive()})
 
@@ -63,10 +65,15 @@ Public Class ProgramTests
             Graphics.FromImage(picture).Clear(Color.FromArgb(200, 100, 50))
             picture.Save(png, Imaging.ImageFormat.Png)
         End Using
+        ' The banner comes in two chunks, and the program is told of it between them.
+        Dim banner As String = Text.Encoding.Default.GetString(png.ToArray())
         Using client As New TcpClient("127.0.0.1", 65528), writer As New IO.StreamWriter(client.GetStream())
-            writer.Write(Text.Encoding.Default.GetString(png.ToArray()))
+            writer.Write(banner.Substring(0, 40))
+            writer.Flush()
+            GM.Send("banner")
+            Thread.Sleep(300)
+            writer.Write(banner.Substring(40))
         End Using
-        GM.Send("banner")
         Assert.True(GM.WaitFor(Function() Form.pic_Banner.Image IsNot Nothing))
         Assert.Equal(Color.FromArgb(200, 100, 50), GM.UI(Function() CType(Form.pic_Banner.Image, Bitmap).GetPixel(5, 5)))
         Assert.True(IO.File.Exists(GameManagerPeer.PathIn(Form, "SavePath") + "\Banners\banner game.jpg"))
