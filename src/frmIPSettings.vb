@@ -3,7 +3,7 @@ Imports System
 Imports System.Net
 Public Class frmIPSettings
     Dim Saved_IP_Address_File As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\PrileMex_RemoteProfiler\" & "GameManager_SavedIp.cfg"
-    Private Sub frm_IPSettings_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmIPSettings_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Runs on every close path, Save or the X button.
         frmMain.Enabled = True
     End Sub

@@ -65,7 +65,7 @@ Public Class IPSettingsTests
         IO.Directory.CreateDirectory(SavedFolder)
         IO.File.WriteAllText(SavedFile, "127.0.0.3" + Environment.NewLine)
         Using other = GameManagerPeer.Listen("127.0.0.3")
-            ' Form1_Load reads the saved address this way before it connects.
+            ' frmMain_Load reads the saved address this way before it connects.
             GM.UI(Sub() Global.RemoteProfilingApp.My.MyProject.Forms.frmIPSettings.LoadManagersIP())
             GM.UI(Sub() GM.Form.btn_Next_Profile.PerformClick())
             Assert.Equal("GetNextProfile", GM.Receive(other))
