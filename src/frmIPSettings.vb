@@ -8,7 +8,7 @@ Public Class frmIPSettings
         frmMain.Enabled = True
     End Sub
     Private Function IsAddressValid(addrString As String) As Boolean
-        Dim address As IPAddress = IPAddress.Parse("127.0.0.1")
+        Dim address As IPAddress = Nothing
         Return IPAddress.TryParse(addrString, address)
     End Function
     Private Sub btn_SaveIP_Click(sender As System.Object, e As System.EventArgs) Handles btn_SaveIP.Click

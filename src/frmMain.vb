@@ -90,7 +90,6 @@ Public Class frmMain
     Private Sub GameManager_UDPClient_ReceiveMessages()
         ' Receive a message
         Dim bytes() As Byte = GameManagerUDPListener.Receive(GameManagerUDPListener_RemoteIpEndPoint)
-        Dim bits As BitArray = New BitArray(bytes)
         Dim text As String = Encoding.ASCII.GetString(bytes).ToLower
 
         ' Process data received
@@ -109,8 +108,7 @@ Public Class frmMain
     Private Sub GameManager_UDPClient_SendData(ByVal OUTPUT As String)
         Try
             'Sends data to remote host
-            Dim letsSend() As Byte = New [Byte](-1) {}
-            letsSend = System.Text.Encoding.ASCII.GetBytes(OUTPUT)
+            Dim letsSend() As Byte = System.Text.Encoding.ASCII.GetBytes(OUTPUT)
             GameManagerUDPSender.Send(letsSend, letsSend.Length)
         Catch ex As Exception
         End Try
