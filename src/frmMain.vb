@@ -268,11 +268,11 @@ Public Class frmMain
         GameManager_UDPClient_SendData("GetCurrentProfile")
     End Sub
 
-    Private Function String2Image(ByVal ByteAr As String) As Image
-        Dim ImageSend() As Byte = System.Text.Encoding.Default.GetBytes(ByteAr)
+    Private Function String2Image(ByVal ImageText As String) As Image
+        Dim ImageBytes() As Byte = System.Text.Encoding.Default.GetBytes(ImageText)
         Try
-            If ImageSend.GetUpperBound(0) > 0 Then
-                Dim MS As New System.IO.MemoryStream(ImageSend)
+            If ImageBytes.GetUpperBound(0) > 0 Then
+                Dim MS As New System.IO.MemoryStream(ImageBytes)
                 Return Image.FromStream(MS)
             Else
                 Return Nothing
@@ -299,23 +299,23 @@ Public Class frmMain
         If BannerListener.Pending Then
             Dim Data As String = ""
             BannerClient = BannerListener.AcceptTcpClient
-            Dim obj As System.IO.StreamReader
-            obj = New System.IO.StreamReader(BannerClient.GetStream)
+            Dim reader As System.IO.StreamReader
+            reader = New System.IO.StreamReader(BannerClient.GetStream)
 
-            While Not obj.EndOfStream
-                Data = Data & Convert.ToChar(obj.Read()).ToString
+            While Not reader.EndOfStream
+                Data = Data & Convert.ToChar(reader.Read()).ToString
             End While
-            obj.Close()
+            reader.Close()
             BannerClient.Close()
 
             Try
-                Dim samp As Image
-                samp = String2Image(Data)
+                Dim BannerImage As Image
+                BannerImage = String2Image(Data)
                 Dim BannerFile As String = BannerPath(lbl_GameName.Text)
                 If BannerFile IsNot Nothing Then
-                    samp.Save(BannerFile)
+                    BannerImage.Save(BannerFile)
                 End If
-                pic_Banner.Image = samp
+                pic_Banner.Image = BannerImage
             Catch ex As Exception
 
             End Try
